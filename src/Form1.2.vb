@@ -168,15 +168,15 @@ Partial Public Class Form1
         Timer1.Enabled = True
 
         utcNow = Date.UtcNow
-        ' The slices assume UtcNow.ToString gives a year-first layout such as yyyy/MM/dd. Another
-        ' culture's format yields other characters.
-        strThisYear = Mid(utcNow.ToString, 1, 4)
-        strThisMonth = Mid(utcNow.ToString, 6, 2)
-        strThisDay = Mid(utcNow.ToString, 9, 2)
+        ' The year, month and day are formatted one by one, so every culture gives the same
+        ' yyyy, MM and dd text as the log's dates.
+        strThisYear = utcNow.ToString("yyyy")
+        strThisMonth = utcNow.ToString("MM")
+        strThisDay = utcNow.ToString("dd")
 
-        ' Str puts a leading space before a non-negative number, so strLastYear starts with a
-        ' space.
-        strLastYear = Str(Val(strThisYear) - 1)
+        ' Trim drops the leading space that Str puts before a non-negative number, so the year
+        ' compares with the years in DT.
+        strLastYear = Trim(Str(Val(strThisYear) - 1))
 
     End Sub
 

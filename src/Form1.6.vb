@@ -259,6 +259,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
 
+        Form19.ComboBox1.Items.Clear()
         Form19.ComboBox1.Items.AddRange(ComboBox1.Items.Cast(Of Object).ToArray())
         ' This selects the last year. If the list is empty, Count - 1 is -1, which leaves nothing
         ' selected.

@@ -487,6 +487,7 @@ Partial Public Class Form1
 
         ' The years are copied from this form's ComboBox1, and the last copied entry is selected.
         ' With no years, Count - 1 is -1 and nothing is selected.
+        Form17.ComboBox1.Items.Clear()
         Form17.ComboBox1.Items.AddRange(ComboBox1.Items.Cast(Of Object).ToArray)
         Form17.ComboBox1.SelectedIndex = Form17.ComboBox1.Items.Count - 1
 
@@ -521,6 +522,7 @@ Partial Public Class Form1
 
         ' The chart window's year picker gets the same years, with the last one selected, before
         ' CheckQSObyOperatingTime runs.
+        Form20.ComboBox1.Items.Clear()
         Form20.ComboBox1.Items.AddRange(ComboBox1.Items.Cast(Of Object).ToArray)
         Form20.ComboBox1.SelectedIndex = Form20.ComboBox1.Items.Count - 1
 

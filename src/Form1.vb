@@ -35,41 +35,6 @@ Partial Public Class Form1
     Dim tempYear As String, tempMode As String, tempBand As String
     Dim selectYear As String, selectMode As String
 
-    ''' <summary>
-    ''' Each band, plus Other and All, has its own field here and in the WAZ, WAS, WAC and Grid
-    ''' groups below. All five groups use the same suffix list, so a band added to one must be added
-    ''' to each of them to keep them parallel.
-    ''' </summary>
-    Dim tempDXCC80 As String
-    Dim tempDXCC40 As String
-    Dim tempDXCC30 As String
-    Dim tempDXCC20 As String, tempDXCC17 As String, tempDXCC15 As String, tempDXCC12 As String
-    Dim tempDXCC10 As String, tempDXCC6 As String, tempDXCCOther As String, tempDXCCAll As String
-
-    Dim tempWAZ80 As String
-    Dim tempWAZ40 As String
-    Dim tempWAZ30 As String
-    Dim tempWAZ20 As String, tempWAZ17 As String, tempWAZ15 As String, tempWAZ12 As String
-    Dim tempWAZ10 As String, tempWAZ6 As String, tempWAZOther As String, tempWAZAll As String
-
-    Dim tempWAS80 As String
-    Dim tempWAS40 As String
-    Dim tempWAS30 As String
-    Dim tempWAS20 As String, tempWAS17 As String, tempWAS15 As String, tempWAS12 As String
-    Dim tempWAS10 As String, tempWAS6 As String, tempWASOther As String, tempWASAll As String
-
-    Dim tempWAC80 As String
-    Dim tempWAC40 As String
-    Dim tempWAC30 As String
-    Dim tempWAC20 As String, tempWAC17 As String, tempWAC15 As String, tempWAC12 As String
-    Dim tempWAC10 As String, tempWAC6 As String, tempWACOther As String, tempWACAll As String
-
-    Dim tempGrid80 As String
-    Dim tempGrid40 As String
-    Dim tempGrid30 As String
-    Dim tempGrid20 As String, tempGrid17 As String, tempGrid15 As String, tempGrid12 As String
-    Dim tempGrid10 As String, tempGrid6 As String, tempGridOther As String, tempGridAll As String
-
     Dim tempCQDXFIELD As String
     Dim mCQDXFIELD As Integer
     ''' <summary>
@@ -187,6 +152,7 @@ Partial Public Class Form1
     Dim o160 As Integer, o80 As Integer, o40 As Integer, o30 As Integer, o20 As Integer, o17 As Integer, o15 As Integer, o12 As Integer, o10 As Integer, o6 As Integer
     Dim p160 As Integer, p80 As Integer, p40 As Integer, p30 As Integer, p20 As Integer, p17 As Integer, p15 As Integer, p12 As Integer, p10 As Integer, p6 As Integer
     Dim strLastYear As String
+    Dim index_P As Integer
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -1,0 +1,6 @@
+''' <summary>
+''' Chart window for the different DXCC worked up to each year in the digital modes.
+''' </summary>
+Public Class Form11b
+
+End Class
