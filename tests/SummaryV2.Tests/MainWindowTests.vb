@@ -62,6 +62,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ExitClosesTheWindowAndKeepsTheMode()
+        Program.Run(Sub()
+                        Dim form = Program.Start()
+                        form.ComboBox2.SelectedItem = "SSB"
+                        form.ExitToolStripMenuItem.PerformClick()
+                        Assert.True(form.IsDisposed)
+                        Assert.Equal(6, SummaryV2.My.MySettings.Default.ModeIndex)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PickersRedrawTheirGridsAndChartsAndTheModeIsKept()
         Program.Run(Sub()
                         Dim form = Program.Start()
