@@ -67,6 +67,7 @@ Partial Class Form13
         'DataGridView1
         '
         Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3})
         Me.DataGridView1.Location = New System.Drawing.Point(10, 10)
         Me.DataGridView1.Name = "DataGridView1"
@@ -95,6 +96,7 @@ Partial Class Form13
         'DataGridView4
         '
         Me.DataGridView4.AllowUserToAddRows = False
+        Me.DataGridView4.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column4, Me.Column5, Me.Column6})
         Me.DataGridView4.Location = New System.Drawing.Point(330, 10)
         Me.DataGridView4.Name = "DataGridView4"
@@ -123,6 +125,7 @@ Partial Class Form13
         'DataGridView6
         '
         Me.DataGridView6.AllowUserToAddRows = False
+        Me.DataGridView6.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView6.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column7, Me.Column8, Me.Column9})
         Me.DataGridView6.Location = New System.Drawing.Point(10, 135)
         Me.DataGridView6.Name = "DataGridView6"
@@ -151,6 +154,7 @@ Partial Class Form13
         'DataGridView7
         '
         Me.DataGridView7.AllowUserToAddRows = False
+        Me.DataGridView7.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView7.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column10, Me.Column11, Me.Column12})
         Me.DataGridView7.Location = New System.Drawing.Point(330, 135)
         Me.DataGridView7.Name = "DataGridView7"
@@ -179,6 +183,7 @@ Partial Class Form13
         'DataGridView2
         '
         Me.DataGridView2.AllowUserToAddRows = False
+        Me.DataGridView2.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column13, Me.Column14, Me.Column15})
         Me.DataGridView2.Location = New System.Drawing.Point(10, 280)
         Me.DataGridView2.Name = "DataGridView2"
@@ -207,6 +212,7 @@ Partial Class Form13
         'DataGridView3
         '
         Me.DataGridView3.AllowUserToAddRows = False
+        Me.DataGridView3.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column16, Me.Column17, Me.Column18})
         Me.DataGridView3.Location = New System.Drawing.Point(330, 280)
         Me.DataGridView3.Name = "DataGridView3"
@@ -235,6 +241,7 @@ Partial Class Form13
         'DataGridView5
         '
         Me.DataGridView5.AllowUserToAddRows = False
+        Me.DataGridView5.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView5.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column19, Me.Column20, Me.Column21})
         Me.DataGridView5.Location = New System.Drawing.Point(10, 335)
         Me.DataGridView5.Name = "DataGridView5"
@@ -263,6 +270,7 @@ Partial Class Form13
         'DataGridView8
         '
         Me.DataGridView8.AllowUserToAddRows = False
+        Me.DataGridView8.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 8.0!)
         Me.DataGridView8.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column22, Me.Column23, Me.Column24})
         Me.DataGridView8.Location = New System.Drawing.Point(330, 335)
         Me.DataGridView8.Name = "DataGridView8"
