@@ -1,7 +1,7 @@
 ' Stand-in for the framework's Chart control (Mono ships only an empty shell of this assembly).
 ' It binds each series to DataSource (one point per row), paints plain bars (stacked types
-' stacked) with axis labels, the X axis title and "#VALY" values, and raises GetToolTipText
-' while the mouse rests on a drawn point.
+' stacked) with axis labels, the X axis title and "#VALY" values, repaints when a series label
+' changes, and raises GetToolTipText while the mouse rests on a drawn point, showing its text there.
 Imports System.ComponentModel
 
 Namespace System.Windows.Forms.DataVisualization.Charting
@@ -13,6 +13,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private Shared ReadOnly Palette As Color() = {Color.SteelBlue, Color.DarkOrange, Color.SeaGreen, Color.Crimson,
             Color.MediumPurple, Color.Goldenrod, Color.Teal, Color.SlateGray, Color.Chocolate, Color.HotPink, Color.Olive}
         Private ReadOnly tip As New ToolTip
+        Private tipText As String = ""
 
         Public ReadOnly Property ChartAreas As New ChartAreaCollection
         Public ReadOnly Property Legends As New LegendCollection
@@ -22,6 +23,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Event GetToolTipText As EventHandler(Of ToolTipEventArgs)
 
         Public Sub New()
+            Series.Owner = Me
             BackColor = Color.White
             DoubleBuffered = True
             ResizeRedraw = True
@@ -46,7 +48,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Private Function PlotArea() As Rectangle
-            Return New Rectangle(40, 10, Math.Max(Width - 50, 1), Math.Max(Height - 50, 1))
+            Return New Rectangle(40, 20, Math.Max(Width - 50, 1), Math.Max(Height - 60, 1))
         End Function
 
         ''' <summary>The rectangle of every drawn bar, with its series and point index.</summary>
@@ -115,7 +117,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 RaiseEvent GetToolTipText(Me, args)
                 text = args.Text
             End If
-            If tip.GetToolTip(Me) <> text Then tip.SetToolTip(Me, text)
+            If text = tipText Then Return
+            tipText = text
+            If text = "" Then tip.Hide(Me) Else tip.Show(text, Me, e.X + 12, e.Y + 12)
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            MyBase.OnMouseLeave(e)
+            tipText = ""
+            tip.Hide(Me)
         End Sub
 
     End Class

@@ -38,6 +38,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class SeriesCollection
         Inherits Collections.ObjectModel.Collection(Of Series)
+        Friend Owner As Chart
+
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            item.Owner = Owner
+            MyBase.InsertItem(index, item)
+        End Sub
 
         Public Overloads Function Add(name As String) As Series
             Dim s As New Series With {.Name = name}
@@ -69,7 +75,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property YAxisType As AxisType
         Public Property XValueMember As String
         Public Property YValueMembers As String
-        Public Property Label As String = ""
+        Friend Owner As Chart
+        Private labelText As String = ""
+
+        ''' <summary>Repaints the chart that shows this series when the label changes.</summary>
+        Public Property Label As String
+            Get
+                Return labelText
+            End Get
+            Set(value As String)
+                labelText = value
+                Owner?.Invalidate()
+            End Set
+        End Property
         Public Property LabelForeColor As Color = Color.Black
         Public ReadOnly Property Points As New DataPointCollection
     End Class

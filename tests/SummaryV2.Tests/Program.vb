@@ -54,13 +54,16 @@ Friend NotInheritable Class Program
     Public Shared ReadOnly Property ThisYear As String = Date.UtcNow.Year.ToString()
     Public Shared ReadOnly Property LastYear As String = (Date.UtcNow.Year - 1).ToString()
 
+    ''' <summary>A fresh folder of the tests' own, so the Open dialog lists only their logs.</summary>
+    Private Shared ReadOnly LogFolder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "SummaryV2.Tests." & Guid.NewGuid().ToString("N"))).FullName
+
     ''' <summary>
-    ''' Writes a test log into the temporary folder with {THIS} and {LAST} made this year and the
+    ''' Writes a test log into the tests' own folder with {THIS} and {LAST} made this year and the
     ''' year before, and returns its path.
     ''' </summary>
     Public Shared Function WriteLog(name As String) As String
         Dim source = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Program).Assembly.Location), name)
-        Dim target = IO.Path.Combine(IO.Path.GetTempPath(), name)
+        Dim target = IO.Path.Combine(LogFolder, name)
         IO.File.WriteAllText(target, IO.File.ReadAllText(source).Replace("{THIS}", ThisYear).Replace("{LAST}", LastYear))
         Return target
     End Function
