@@ -42,6 +42,7 @@ Partial Public Class Form1
         tempLine = ""
         numInformationalEntry = 0
         numUnknownDXCC = 0
+        numDXCCdeletedField = 0
         My.Settings.ModeIndex = 0
         ShowInformationalEntriesToolStripMenuItem.Enabled = True
         ShowQSOsWithUnknownDXCCToolStripMenuItem.Enabled = True

@@ -228,6 +228,7 @@ Partial Public Class Form1
             strDXCC = ""
             strMode = ""
             strBand = ""
+            strSubMode = ""
             strWAZ = ""
             strWAS = ""
             strWAC = ""
@@ -400,6 +401,7 @@ Partial Public Class Form1
                 ' The tag is 29 characters long, so the flag is the character straight after it.
                 ' Records without the tag count as "N".
                 strDXCCdeleted = Mid(strLine, posDXCCdeleted + 29, 1)
+                numDXCCdeletedField = numDXCCdeletedField + 1
             Else
                 strDXCCdeleted = "N"
             End If
@@ -437,8 +439,10 @@ Partial Public Class Form1
                 eqslS = "N"
             End If
 
-            If InStr(tempMode, strMode) = 0 Then
-                tempMode = tempMode + strMode
+            ' Modes are wrapped in semicolons like the bands below, so a mode inside a listed one,
+            ' such as "PSK" inside "QPSK", is still added.
+            If InStr(tempMode, ";" + strMode + ";") = 0 Then
+                tempMode = tempMode + ";" + strMode + ";"
                 ComboBox2.Items.Add(strMode)
             End If
 
@@ -483,9 +487,9 @@ Partial Public Class Form1
         ComboBox3.Items.Insert(0, "All Band")
         ComboBox3.SelectedIndex = 0
         ' These are the years of the first and last records in file order, not the smallest and
-        ' largest years.
-        fromYear = DT.Rows(0)(0)
-        toYear = DT.Rows(DT.Rows.Count - 1)(0)
+        ' largest years. A log with no complete record has neither.
+        fromYear = If(DT.Rows.Count > 0, DT.Rows(0)(0), "")
+        toYear = If(DT.Rows.Count > 0, DT.Rows(DT.Rows.Count - 1)(0), "")
         ' numAll is the index of the last row, one less than the record count.
         numAll = DT.Rows.Count - 1
         Check_1()
@@ -494,9 +498,8 @@ Partial Public Class Form1
         ' Str adds a leading space here too, which separates the numbers from the text around
         ' them.
         Me.Text = "Total " + Str(DT.Rows.Count) + " QSOs found in " + FileTitle + " from " + fromYear + " to " + toYear + "  (including " + Str(numInformationalEntry) + " informational entries)"
-        ' For an Integer, Nothing equals 0, so this tests whether the last record read had the
-        ' deleted flag. That record alone decides whether the whole title is replaced.
-        If posDXCCdeleted = Nothing Then
+        ' The whole title is replaced only when no record read had the deleted flag.
+        If numDXCCdeletedField = 0 Then
             Me.Text = "<APP_LOGGER32_DXCC_DELETED:1>Y/N field not found"
         End If
         If numInformationalEntry = 0 Then

@@ -422,7 +422,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
             End With
             With Form4.Chart1
@@ -431,7 +431,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
             End With
             With Form5.Chart1
@@ -440,7 +440,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
             End With
             With Form6.Chart1
@@ -449,7 +449,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -459,7 +459,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -469,7 +469,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -479,7 +479,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -496,7 +496,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -506,7 +506,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -516,7 +516,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -526,7 +526,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -536,7 +536,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -546,7 +546,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -556,7 +556,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With
@@ -566,7 +566,7 @@ Partial Public Class Form1
                 .Legends(0).BackColor = Color.White
                 .Legends(0).ForeColor = Color.Black
                 .ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.Black
-                .ChartAreas(0).AxisX.TitleForeColor = Color.White
+                .ChartAreas(0).AxisX.TitleForeColor = Color.Black
                 .ChartAreas(0).AxisY.LabelStyle.ForeColor = Color.Black
                 .Series(0).LabelForeColor = Color.Black
             End With

@@ -171,7 +171,7 @@ Partial Public Class Form1
         With Form13.DataGridView6
             ' Five rows, one per label below.
             .RowCount = 5
-            For i = 0 To 3
+            For i = 0 To 4
                 .Rows(i).Height = 17
             Next
             ' These labels fix the row order FT4, FT8, both, PSK, RTTY that the counts after the
@@ -188,7 +188,7 @@ Partial Public Class Form1
 
         With Form13.DataGridView7
             .RowCount = 5
-            For i = 0 To 3
+            For i = 0 To 4
                 .Rows(i).Height = 17
             Next
             .Rows(0).Cells(0).Value = "FT4"
@@ -343,10 +343,9 @@ Partial Public Class Form1
                         Award_D_Mix_A_Current = Award_D_Mix_A_Current + DT.Rows(t)(3) + vbCrLf
                         Count_D_Mix_A_Current = Count_D_Mix_A_Current + 1
 
-                        ' Unlike every other group, an empty column 17 also counts as current
-                        ' here. The same first-row rule applies: only the first confirmed row for
-                        ' a code is tested.
-                        If DT.Rows(t)(17) = "N" Or DT.Rows(t)(17) = "" Then
+                        ' The same first-row rule applies: only the first confirmed row for a code
+                        ' is tested.
+                        If DT.Rows(t)(17) = "N" Then
                             If InStr(Award_A_Mix_A_Current, DT.Rows(t)(3)) = 0 Then     'DXCC Challenge for Current
                                 Award_A_Mix_A_Current = Award_A_Mix_A_Current + DT.Rows(t)(3) + vbCrLf
                                 Count_A_Mix_A_Current = Count_A_Mix_A_Current + 1
@@ -568,42 +567,41 @@ Partial Public Class Form1
             End If
             'Award Tanuki now
             If DT.Rows(t)(16) <> "" Then
-                ' The terminator is written back into the row itself, so after this runs the cell
-                ' holds the reference followed by vbCrLf for any later reader of DT. Searching
-                ' with the terminator stops a reference from matching the start of a longer one,
-                ' so "AB-1" is not found in a list holding "AB-12". The current list below uses
-                ' the same terminated value.
-                DT.Rows(t)(16) = DT.Rows(t)(16) + vbCrLf
-                If InStr(AwardTanuki_All, DT.Rows(t)(16)) = 0 Then
+                ' The reference is taken with a vbCrLf terminator, leaving the row as it is.
+                ' Searching with the terminator stops a reference from matching the start of a
+                ' longer one, so "AB-1" is not found in a list holding "AB-12". The current list
+                ' below uses the same terminated value.
+                Dim refTanuki As String = DT.Rows(t)(16) + vbCrLf
+                If InStr(AwardTanuki_All, refTanuki) = 0 Then
                     CountTanuki_All = CountTanuki_All + 1
-                    AwardTanuki_All = AwardTanuki_All + DT.Rows(t)(16)
+                    AwardTanuki_All = AwardTanuki_All + refTanuki
                 End If
                 ' The list check comes first, but an unconfirmed row adds nothing, so a later
                 ' confirmed row for the same reference can still count.
-                If InStr(AwardTanuki_Current, DT.Rows(t)(16)) = 0 Then
+                If InStr(AwardTanuki_Current, refTanuki) = 0 Then
                     ' Tanuki and IOTA take column 10 or 12 as confirmation, not 11 as the entity
                     ' counts do.
                     If DT.Rows(t)(10) = "Y" Or DT.Rows(t)(12) = "Y" Then
                         CountTanuki_Current = CountTanuki_Current + 1
-                        AwardTanuki_Current = AwardTanuki_Current + DT.Rows(t)(16)
+                        AwardTanuki_Current = AwardTanuki_Current + refTanuki
                     End If
                 End If
             End If
 
             'Award IOTA Mix
             If DT.Rows(t)(9) <> "" Then
-                ' Same as the Tanuki step: the terminator goes into the row, and the search
-                ' includes it, so a reference is not matched against the start of a longer one.
-                DT.Rows(t)(9) = DT.Rows(t)(9) + vbCrLf
-                If InStr(AwardIOTA_All, DT.Rows(t)(9)) = 0 Then
+                ' Same as the Tanuki step: the search includes the terminator, so a reference is
+                ' not matched against the start of a longer one.
+                Dim refIOTA As String = DT.Rows(t)(9) + vbCrLf
+                If InStr(AwardIOTA_All, refIOTA) = 0 Then
                     CountIOTA_All = CountIOTA_All + 1
-                    AwardIOTA_All = AwardIOTA_All + DT.Rows(t)(9)
+                    AwardIOTA_All = AwardIOTA_All + refIOTA
 
                 End If
-                If InStr(AwardIOTA_Current, DT.Rows(t)(9)) = 0 Then
+                If InStr(AwardIOTA_Current, refIOTA) = 0 Then
                     If DT.Rows(t)(10) = "Y" Or DT.Rows(t)(12) = "Y" Then
                         CountIOTA_Current = CountIOTA_Current + 1
-                        AwardIOTA_Current = AwardIOTA_Current + DT.Rows(t)(9)
+                        AwardIOTA_Current = AwardIOTA_Current + refIOTA
                     End If
                 End If
             End If

@@ -66,7 +66,7 @@ Partial Public Class Form1
     Dim m160B As Integer, m80B As Integer, m40B As Integer, m30B As Integer, m20B As Integer, m17B As Integer, m15B As Integer, m12B As Integer, m10B As Integer, m6B As Integer, mOtherB As Integer
     Dim strCNTY As String, posCNTY As Integer, lenCNTY As Integer
     Dim tempCNTYx As String, tempGRIDx As String
-    Dim posDXCCdeleted As Integer, strDXCCdeleted As String
+    Dim posDXCCdeleted As Integer, strDXCCdeleted As String, numDXCCdeletedField As Integer
     Dim mDXCCdel As Integer, tempDXCCdel As String
     Dim strWPX As String, posWPX As Integer, lenWPX As Integer
     Dim q As Integer

@@ -32,6 +32,11 @@ Public Class MainWindowTests
                         Assert.Equal({0, 0, 3, 0, 0, 0, 3, 0, 0, 0, 0, 0}, Program.Values(form.Chart5.Series(0)))
                         Assert.Equal({0, 2, 0, 4, 0, 0}, Program.Values(form.Chart6.Series(0)))
                         Assert.Equal("AS", form.Chart6.Series(0).Points(1).AxisLabel)
+                        ' A log with a header and no record loads with no QSO, and no record has the
+                        ' deleted flag.
+                        form = Program.Start(log:="empty.adi")
+                        Assert.Equal("<APP_LOGGER32_DXCC_DELETED:1>Y/N field not found", form.Text)
+                        Assert.Equal(New Integer(11) {}, Program.Cells(form.DataGridView3, 0))
                     End Sub)
     End Sub
 
@@ -126,6 +131,12 @@ Public Class MainWindowTests
                         form.GrayBackcolorToolStripMenuItem.PerformClick()
                         Assert.Equal(Color.White, form.BackColor)
                         Assert.Equal(Color.White, Program.Forms.Form22.Chart1.BackColor)
+                        With Program.Forms
+                            For Each chart In {.Form3.Chart1, .Form4.Chart1, .Form5.Chart1, .Form6.Chart1, .Form7.Chart1, .Form8.Chart1, .Form9.Chart1, .Form10.Chart1,
+                                               .Form11.Chart1, .Form11a.Chart1, .Form11b.Chart1, .Form11c.Chart1, .Form12.Chart1, .Form14.Chart1, .Form15.Chart1}
+                                Assert.Equal(Color.Black, chart.ChartAreas(0).AxisX.TitleForeColor)
+                            Next
+                        End With
                         Assert.Equal(Color.White, Program.Forms.Form16.BackColor)
                         form.GrayBackcolorToolStripMenuItem.PerformClick()
                         form.Close()

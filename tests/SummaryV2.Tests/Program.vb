@@ -70,17 +70,17 @@ Friend NotInheritable Class Program
 
     ''' <summary>
     ''' Disposes the windows of the test before, gives the settings their defaults (a first run)
-    ''' with the log kept as the dialog keeps it, unless keepSettings, then shows Form1 and pumps
-    ''' messages until Timer1 has read the log.
+    ''' with the log (test.adi unless named) kept as the dialog keeps it, unless keepSettings, then
+    ''' shows Form1 and pumps messages until Timer1 has read the log.
     ''' </summary>
-    Public Shared Function Start(Optional keepSettings As Boolean = False) As SummaryV2.Form1
+    Public Shared Function Start(Optional keepSettings As Boolean = False, Optional log As String = "test.adi") As SummaryV2.Form1
         For Each p In GetType(SummaryV2.My.MyProject.MyForms).GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType))
             p.SetValue(Forms, Nothing)
         Next
         If Not keepSettings Then
             SummaryV2.My.MySettings.Default.Reset()
-            SummaryV2.My.MySettings.Default.FileName = WriteLog("test.adi")
-            SummaryV2.My.MySettings.Default.FileTitle = "test.adi"
+            SummaryV2.My.MySettings.Default.FileName = WriteLog(log)
+            SummaryV2.My.MySettings.Default.FileTitle = log
         End If
         Return ShowMain()
     End Function
@@ -92,7 +92,7 @@ Friend NotInheritable Class Program
         Dim form = Forms.Form1
         form.Show()
         Dim until = Date.Now.AddSeconds(20)
-        Do While Not form.Text.StartsWith("Total") AndAlso Date.Now < until
+        Do While form.Timer1.Enabled AndAlso Date.Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
@@ -118,6 +118,13 @@ Friend NotInheritable Class Program
             item.PerformClick()
         End Using
         Return text
+    End Function
+
+    ''' <summary>
+    ''' The rows readADIF added to Form1's DT.
+    ''' </summary>
+    Public Shared Function LogTable(form As SummaryV2.Form1) As DataTable
+        Return GetType(SummaryV2.Form1).GetField("DT", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
     End Function
 
     ''' <summary>
