@@ -7,7 +7,8 @@ Public Class ReadAdifTests
     Public Sub EachFieldFormGivesItsValue()
         Program.Run(Sub()
                         Dim form = Program.Start()
-                        Dim row = Function(callsign As String) Program.LogTable(form).Rows.Cast(Of DataRow).Single(Function(r) r("Call") = callsign)
+                        Dim table = Program.LogTable(form)
+                        Dim row = Function(callsign As String) table.Rows.Cast(Of DataRow).Single(Function(r) r("Call") = callsign)
                         ' <QSO_DATE:8:D> carries a type after the length.
                         Assert.Equal({"2020", "03", "11"}, {row("DL1AA")("Year"), row("DL1AA")("Date"), row("DL1AA")("Today")})
                         ' A two-digit call length; a one-digit DXCC is padded; no state outside the USA.
