@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' Form16. Column 1 of each grid gets the worked count and column 2 the confirmed count. The
     ''' _D_ counts take all entities, while the _A_ counts take only rows whose column 17 is "N".
     ''' </summary>
-    Private Sub Check_14()
+    Private Sub FillAwardSummary()
         'DXCC all time: Mix, CW, Digital, Phone (_All worked, _Current confirmed)
         Dim Count_D_Mix_A_All As Integer
         Dim Count_D_CW_A_All As Integer

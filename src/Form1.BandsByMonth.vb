@@ -1,24 +1,24 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Chart_YY()
+    Private Sub ChartBandsByMonth()
 
         ' Clearing first lets the loop re-add series with the same names on every redraw, because
         ' a chart does not accept two series with one name.
         Form19.Chart1.Series.Clear()
-        Dim datasetYY As DataSet = GetData_YY()
-        Form19.Chart1.DataSource = datasetYY
+        Dim datasetBandsByMonth As DataSet = GetData_BandsByMonth()
+        Form19.Chart1.DataSource = datasetBandsByMonth
         ' Starts at 1 because column 0 is Month, which is the X value for every series. Each band
         ' column becomes one stacked series named after that column.
-        For I = 1 To datasetYY.Tables(0).Columns.Count - 1
-            Dim sSeriesName As String = datasetYY.Tables(0).Columns(I).ColumnName
+        For I = 1 To datasetBandsByMonth.Tables(0).Columns.Count - 1
+            Dim sSeriesName As String = datasetBandsByMonth.Tables(0).Columns(I).ColumnName
             Form19.Chart1.Series.Add(sSeriesName)
             Form19.Chart1.Series(sSeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedColumn
-            Form19.Chart1.Series(sSeriesName).XValueMember = datasetYY.Tables(0).Columns(0).ColumnName.ToString
+            Form19.Chart1.Series(sSeriesName).XValueMember = datasetBandsByMonth.Tables(0).Columns(0).ColumnName.ToString
             Form19.Chart1.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Form19.Chart1.ChartAreas(0).AxisX.Title = "QSO by Band for each Month " & Form19.ComboBox1.Text
             ' The Y member is found by the series name, so series names must stay equal to the
-            ' column names from GetData_YY.
+            ' column names from GetData_BandsByMonth.
             Form19.Chart1.Series(sSeriesName).YValueMembers = sSeriesName
             Form19.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
         Next
@@ -56,7 +56,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Function GetData_YY()
+    Private Function GetData_BandsByMonth()
         Dim dataset As New DataSet()
         Dim onetable As New DataTable
 
@@ -253,11 +253,7 @@ Partial Public Class Form1
 
     End Function
 
-    ''' <summary>
-    ''' This runs on ToolStripMenuItem13.Click because of the Handles clause, not because of the
-    ''' method name.
-    ''' </summary>
-    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
+    Private Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
 
         Form19.ComboBox1.Items.Clear()
         Form19.ComboBox1.Items.AddRange(ComboBox1.Items.Cast(Of Object).ToArray())
@@ -265,7 +261,7 @@ Partial Public Class Form1
         ' selected.
         Form19.ComboBox1.SelectedIndex = Form19.ComboBox1.Items.Count - 1
 
-        YY()
+        ShowBandsByMonth()
 
     End Sub
 
@@ -279,7 +275,4 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs)
-
-    End Sub
 End Class

@@ -8,20 +8,20 @@ Partial Public Class Form1
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         selectYear = ComboBox1.SelectedItem
-        Check_1()
-        Check_2()
-        Check_12()
+        FillBandSummary()
+        FillModeSummary()
+        DrawMainCharts()
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         selectMode = ComboBox2.SelectedItem
-        Check_1()
-        Check_12()
+        FillBandSummary()
+        DrawMainCharts()
     End Sub
 
     Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
-        Check_2()
-        Check_12()
+        FillModeSummary()
+        DrawMainCharts()
     End Sub
 
     ''' <summary>
@@ -212,13 +212,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Check_14 moves ProgressBar1 one step per row from index_P, so both are set for DT first.
+    ''' FillAwardSummary moves ProgressBar1 one step per row from index_P, so both are set for DT first.
     ''' </summary>
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
         ProgressBar1.Maximum = DT.Rows.Count
         index_P = 0
         ProgressBar1.Visible = True
-        Check_14()
+        FillAwardSummary()
         ProgressBar1.Visible = False
         Form13.Show()
         Form16.Show()

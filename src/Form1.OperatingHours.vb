@@ -482,8 +482,8 @@ Partial Public Class Form1
 
 #End Region
 
-#Region "Mode Menu"
-    Private Sub ToolStripMenuItem10_Click_1(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
+#Region "More chart menu"
+    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
 
         ' The years are copied from this form's ComboBox1, and the last copied entry is selected.
         ' With no years, Count - 1 is -1 and nothing is selected.
@@ -513,12 +513,12 @@ Partial Public Class Form1
             .SelectedIndex = CInt(Val(strThisMonth) - 1)
         End With
 
-        ' Both pickers already hold their selections when XX is called.
-        XX()
+        ' Both pickers already hold their selections when ShowMonthActivity is called.
+        ShowMonthActivity()
 
     End Sub
 
-    Private Sub ToolStripMenuItem11_Click_1(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
+    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
 
         ' The chart window's year picker gets the same years, with the last one selected, before
         ' CheckQSObyOperatingTime runs.

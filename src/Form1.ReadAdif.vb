@@ -492,9 +492,9 @@ Partial Public Class Form1
         toYear = If(DT.Rows.Count > 0, DT.Rows(DT.Rows.Count - 1)(0), "")
         ' numAll is the index of the last row, one less than the record count.
         numAll = DT.Rows.Count - 1
-        Check_1()
-        Check_2()
-        Check_12()
+        FillBandSummary()
+        FillModeSummary()
+        DrawMainCharts()
         ' Str adds a leading space here too, which separates the numbers from the text around
         ' them.
         Me.Text = "Total " + Str(DT.Rows.Count) + " QSOs found in " + FileTitle + " from " + fromYear + " to " + toYear + "  (including " + Str(numInformationalEntry) + " informational entries)"

@@ -3,7 +3,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ' The band and mode columns of the grids and charts, as Check_14 names them; any other band or
+    ' The band and mode columns of the grids and charts, as FillAwardSummary names them; any other band or
     ' mode counts as "Other".
     Private ReadOnly BandList As String() = {"160m", "80m", "40m", "30m", "20m", "17m", "15m", "12m", "10m", "6m"}
     Private ReadOnly ModeList As String() = {"CW", "FT4", "FT8", "PSK", "RTTY", "SSB"}
@@ -69,7 +69,7 @@ Partial Public Class Form1
     ''' DataGridView3: the year and mode chosen ("Mix Mode" is every mode), one column per band,
     ''' then Other and All.
     ''' </summary>
-    Private Sub Check_1()
+    Private Sub FillBandSummary()
         Dim rows = RowsOf(selectYear).Where(Function(r) selectMode = "Mix Mode" OrElse r(4) = selectMode).ToList()
         For b = 1 To 11
             Dim band As String = DataGridView3.Columns(b).HeaderText
@@ -82,7 +82,7 @@ Partial Public Class Form1
     ''' DataGridView2: the year and band chosen ("All Band" is every band), one column per mode,
     ''' then Other and Mix.
     ''' </summary>
-    Private Sub Check_2()
+    Private Sub FillModeSummary()
         Dim band As String = ComboBox3.SelectedItem
         Dim rows = RowsOf(selectYear).Where(Function(r) band = "All Band" OrElse r(5) = band).ToList()
         For m = 1 To 7
@@ -97,7 +97,7 @@ Partial Public Class Form1
     ''' DataGridView3 and DataGridView2, Chart5 the QSOs per month (kept in DataGridView1 too) and
     ''' Chart6 the QSOs per continent. The grids are coloured last.
     ''' </summary>
-    Private Sub Check_12()
+    Private Sub DrawMainCharts()
         BindChart(Chart1, GridTable(DataGridView3, 11))
         BindChart(Chart7, GridTable(DataGridView2, 7))
         Dim rows = RowsOf(selectYear)
@@ -219,7 +219,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Counts the QSOs per band and month of the year picked in Form19, draws them and shows it.
     ''' </summary>
-    Friend Sub YY()
+    Friend Sub ShowBandsByMonth()
         Dim counts = CountBy(RowsOf(Form19.ComboBox1.Text), Function(r) r(5) & r(1))
         m160_01 = CountOf(counts, "160m01") : m160_02 = CountOf(counts, "160m02") : m160_03 = CountOf(counts, "160m03") : m160_04 = CountOf(counts, "160m04") : m160_05 = CountOf(counts, "160m05") : m160_06 = CountOf(counts, "160m06") : m160_07 = CountOf(counts, "160m07") : m160_08 = CountOf(counts, "160m08") : m160_09 = CountOf(counts, "160m09") : m160_10 = CountOf(counts, "160m10") : m160_11 = CountOf(counts, "160m11") : m160_12 = CountOf(counts, "160m12")
         m80_01 = CountOf(counts, "80m01") : m80_02 = CountOf(counts, "80m02") : m80_03 = CountOf(counts, "80m03") : m80_04 = CountOf(counts, "80m04") : m80_05 = CountOf(counts, "80m05") : m80_06 = CountOf(counts, "80m06") : m80_07 = CountOf(counts, "80m07") : m80_08 = CountOf(counts, "80m08") : m80_09 = CountOf(counts, "80m09") : m80_10 = CountOf(counts, "80m10") : m80_11 = CountOf(counts, "80m11") : m80_12 = CountOf(counts, "80m12")
@@ -231,7 +231,7 @@ Partial Public Class Form1
         m12_01 = CountOf(counts, "12m01") : m12_02 = CountOf(counts, "12m02") : m12_03 = CountOf(counts, "12m03") : m12_04 = CountOf(counts, "12m04") : m12_05 = CountOf(counts, "12m05") : m12_06 = CountOf(counts, "12m06") : m12_07 = CountOf(counts, "12m07") : m12_08 = CountOf(counts, "12m08") : m12_09 = CountOf(counts, "12m09") : m12_10 = CountOf(counts, "12m10") : m12_11 = CountOf(counts, "12m11") : m12_12 = CountOf(counts, "12m12")
         m10_01 = CountOf(counts, "10m01") : m10_02 = CountOf(counts, "10m02") : m10_03 = CountOf(counts, "10m03") : m10_04 = CountOf(counts, "10m04") : m10_05 = CountOf(counts, "10m05") : m10_06 = CountOf(counts, "10m06") : m10_07 = CountOf(counts, "10m07") : m10_08 = CountOf(counts, "10m08") : m10_09 = CountOf(counts, "10m09") : m10_10 = CountOf(counts, "10m10") : m10_11 = CountOf(counts, "10m11") : m10_12 = CountOf(counts, "10m12")
         m6_01 = CountOf(counts, "6m01") : m6_02 = CountOf(counts, "6m02") : m6_03 = CountOf(counts, "6m03") : m6_04 = CountOf(counts, "6m04") : m6_05 = CountOf(counts, "6m05") : m6_06 = CountOf(counts, "6m06") : m6_07 = CountOf(counts, "6m07") : m6_08 = CountOf(counts, "6m08") : m6_09 = CountOf(counts, "6m09") : m6_10 = CountOf(counts, "6m10") : m6_11 = CountOf(counts, "6m11") : m6_12 = CountOf(counts, "6m12")
-        Chart_YY()
+        ChartBandsByMonth()
         Form19.Show()
     End Sub
 
@@ -239,7 +239,7 @@ Partial Public Class Form1
     ''' Counts the QSOs of the year and month picked in Form17 per day, band, mode and continent,
     ''' draws its four charts and shows it.
     ''' </summary>
-    Friend Sub XX()
+    Friend Sub ShowMonthActivity()
         Dim rows = RowsOf(Form17.ComboBox1.Text).Where(Function(r) r(1) = Form17.ComboBox2.Text).ToList()
         BindChart(Form17.Chart1, CountTable(Enumerable.Range(1, 31).Select(Function(d) d.ToString("00")), rows, Function(r) r(19)))
         BindChart(Form17.Chart2, CountTable(BandList.Concat({"Other"}), rows, AddressOf BandOf))

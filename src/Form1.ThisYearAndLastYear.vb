@@ -4,8 +4,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Private Sub ChartQSOsByBandThisYearAndLastYear()
 
         ' Clearing first lets the method run again: the loop below adds series by column name, and

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Window of the all time award summary grids that Form1.Check_14 fills.
+''' Window of the all time award summary grids that Form1.FillAwardSummary fills.
 ''' </summary>
 Public Class Form13
 

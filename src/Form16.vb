@@ -1,5 +1,5 @@
 ''' <summary>
-''' Window of the per-band points grid that Form1.Check_14 fills.
+''' Window of the per-band points grid that Form1.FillAwardSummary fills.
 ''' </summary>
 Public Class Form16
 

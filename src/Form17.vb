@@ -7,7 +7,7 @@ Public Class Form17
     ''' A new year or month picked here is counted and drawn again.
     ''' </summary>
     Private Sub ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged, ComboBox2.SelectedIndexChanged
-        Form1.XX()
+        Form1.ShowMonthActivity()
     End Sub
 
 End Class

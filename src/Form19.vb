@@ -7,7 +7,7 @@ Public Class Form19
     ''' A new year picked here is counted and drawn again.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Form1.YY()
+        Form1.ShowBandsByMonth()
     End Sub
 
 End Class
