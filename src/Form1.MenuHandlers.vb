@@ -113,8 +113,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub QSOsByYearToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QSOsByYearToolStripMenuItem.Click
-        FillByYear(DT2, Function(y, mode) RowsOf(y).Count(Function(r) ModeOf(r) = mode))
-        ShowChart(Form3, Form3.Chart1, DT2, "QSOs by mode/year", SeriesChartType.StackedColumn)
+        FillByYear(ModesByYearTable, Function(y, mode) RowsOf(y).Count(Function(r) ModeOf(r) = mode))
+        ShowChart(Form3, Form3.Chart1, ModesByYearTable, "QSOs by mode/year", SeriesChartType.StackedColumn)
     End Sub
 
     Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
@@ -127,14 +127,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub QSOsByBandyearToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QSOsByBandyearToolStripMenuItem.Click
-        ' DT3's band columns are named without the "m".
-        FillByYear(DT3, Function(y, band) RowsOf(y).Count(Function(r) BandOf(r) = If(band = "Other", band, band & "m")))
-        ShowChart(Form4, Form4.Chart1, DT3, "QSOs by band/year", SeriesChartType.StackedColumn)
+        ' BandsByYearTable's band columns are named without the "m".
+        FillByYear(BandsByYearTable, Function(y, band) RowsOf(y).Count(Function(r) BandOf(r) = If(band = "Other", band, band & "m")))
+        ShowChart(Form4, Form4.Chart1, BandsByYearTable, "QSOs by band/year", SeriesChartType.StackedColumn)
     End Sub
 
     Private Sub QSOsByContinentyearToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QSOsByContinentyearToolStripMenuItem.Click
-        FillByYear(DT4, Function(y, cont) RowsOf(y).Count(Function(r) r(8) = cont))
-        ShowChart(Form5, Form5.Chart1, DT4, "QSOs by continent/year", SeriesChartType.StackedColumn)
+        FillByYear(ContinentsByYearTable, Function(y, cont) RowsOf(y).Count(Function(r) r(8) = cont))
+        ShowChart(Form5, Form5.Chart1, ContinentsByYearTable, "QSOs by continent/year", SeriesChartType.StackedColumn)
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
@@ -169,23 +169,23 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
-        FillByYear(DT5, Function(y, c) Different(RowsUpTo(y), 9))
-        ShowChart(Form12, Form12.Chart1, DT5, "Cumulative CQDXFIELD (All band & Mix mode)")
+        FillByYear(CqdxfieldByYearTable, Function(y, c) Different(RowsUpTo(y), 9))
+        ShowChart(Form12, Form12.Chart1, CqdxfieldByYearTable, "Cumulative CQDXFIELD (All band & Mix mode)")
     End Sub
 
     Private Sub DXCCByYearToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DXCCByYearToolStripMenuItem.Click
-        FillByYear(DT6, Function(y, c) Different(RowsOf(y), 3))
-        ShowChart(Form6, Form6.Chart1, DT6, "DXCC by year (All band & Mix mode)")
+        FillByYear(DxccByYearTable, Function(y, c) Different(RowsOf(y), 3))
+        ShowChart(Form6, Form6.Chart1, DxccByYearTable, "DXCC by year (All band & Mix mode)")
     End Sub
 
     Private Sub WAZByYearAllBandMixModeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WAZByYearAllBandMixModeToolStripMenuItem.Click
-        FillByYear(DT7, Function(y, c) Different(RowsOf(y), 6))
-        ShowChart(Form7, Form7.Chart1, DT7, "WAZ by year (All band & Mix mode)")
+        FillByYear(WazByYearTable, Function(y, c) Different(RowsOf(y), 6))
+        ShowChart(Form7, Form7.Chart1, WazByYearTable, "WAZ by year (All band & Mix mode)")
     End Sub
 
     Private Sub WASByYearAllBandMixModeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WASByYearAllBandMixModeToolStripMenuItem.Click
-        FillByYear(DT8, Function(y, c) Different(RowsOf(y), 7))
-        ShowChart(Form8, Form8.Chart1, DT8, "WAS by year (All band & Mix mode)")
+        FillByYear(WasByYearTable, Function(y, c) Different(RowsOf(y), 7))
+        ShowChart(Form8, Form8.Chart1, WasByYearTable, "WAS by year (All band & Mix mode)")
     End Sub
 
     Private Sub ToolStripMenuItem14_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem14.Click
@@ -230,11 +230,11 @@ Partial Public Class Form1
         Dim thisYear = RowsOf(strThisYear)
         Dim lastYear = RowsOf(strLastYear)
         Dim counts = CountBy(thisYear, AddressOf BandOf)
-        o160 = CountOf(counts, "160m") : o80 = CountOf(counts, "80m") : o40 = CountOf(counts, "40m") : o30 = CountOf(counts, "30m") : o20 = CountOf(counts, "20m")
-        o17 = CountOf(counts, "17m") : o15 = CountOf(counts, "15m") : o12 = CountOf(counts, "12m") : o10 = CountOf(counts, "10m") : o6 = CountOf(counts, "6m")
+        thisYear160 = CountOf(counts, "160m") : thisYear80 = CountOf(counts, "80m") : thisYear40 = CountOf(counts, "40m") : thisYear30 = CountOf(counts, "30m") : thisYear20 = CountOf(counts, "20m")
+        thisYear17 = CountOf(counts, "17m") : thisYear15 = CountOf(counts, "15m") : thisYear12 = CountOf(counts, "12m") : thisYear10 = CountOf(counts, "10m") : thisYear6 = CountOf(counts, "6m")
         counts = CountBy(lastYear, AddressOf BandOf)
-        p160 = CountOf(counts, "160m") : p80 = CountOf(counts, "80m") : p40 = CountOf(counts, "40m") : p30 = CountOf(counts, "30m") : p20 = CountOf(counts, "20m")
-        p17 = CountOf(counts, "17m") : p15 = CountOf(counts, "15m") : p12 = CountOf(counts, "12m") : p10 = CountOf(counts, "10m") : p6 = CountOf(counts, "6m")
+        previousYear160 = CountOf(counts, "160m") : previousYear80 = CountOf(counts, "80m") : previousYear40 = CountOf(counts, "40m") : previousYear30 = CountOf(counts, "30m") : previousYear20 = CountOf(counts, "20m")
+        previousYear17 = CountOf(counts, "17m") : previousYear15 = CountOf(counts, "15m") : previousYear12 = CountOf(counts, "12m") : previousYear10 = CountOf(counts, "10m") : previousYear6 = CountOf(counts, "6m")
         ChartQSOsByBandThisYearAndLastYear()
         Form22.Label1.Text = "This year " & strThisYear & ": " & thisYear.Count & " QSOs"
         Form22.Label2.Text = "Previous year " & strLastYear & ": " & lastYear.Count & " QSOs"

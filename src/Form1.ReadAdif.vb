@@ -8,13 +8,13 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim DT As New DataTable
-    Dim DT2 As New DataTable
-    Dim DT3 As New DataTable
-    Dim DT4 As New DataTable
-    Dim DT5 As New DataTable
-    Dim DT6 As New DataTable
-    Dim DT7 As New DataTable
-    Dim DT8 As New DataTable
+    Dim ModesByYearTable As New DataTable
+    Dim BandsByYearTable As New DataTable
+    Dim ContinentsByYearTable As New DataTable
+    Dim CqdxfieldByYearTable As New DataTable
+    Dim DxccByYearTable As New DataTable
+    Dim WazByYearTable As New DataTable
+    Dim WasByYearTable As New DataTable
 
     Public Sub New()
         InitializeComponent()
@@ -43,46 +43,46 @@ Partial Public Class Form1
         DT.Columns.Add("Today")
         DT.Columns.Add("OT")
 
-        DT2.Columns.Add("Month")
-        DT2.Columns.Add("CW")
-        DT2.Columns.Add("FT4")
-        DT2.Columns.Add("FT8")
-        DT2.Columns.Add("PSK")
-        DT2.Columns.Add("RTTY")
-        DT2.Columns.Add("SSB")
-        DT2.Columns.Add("Other")
+        ModesByYearTable.Columns.Add("Year")
+        ModesByYearTable.Columns.Add("CW")
+        ModesByYearTable.Columns.Add("FT4")
+        ModesByYearTable.Columns.Add("FT8")
+        ModesByYearTable.Columns.Add("PSK")
+        ModesByYearTable.Columns.Add("RTTY")
+        ModesByYearTable.Columns.Add("SSB")
+        ModesByYearTable.Columns.Add("Other")
 
-        DT3.Columns.Add("Year")
-        DT3.Columns.Add("160")
-        DT3.Columns.Add("80")
-        DT3.Columns.Add("40")
-        DT3.Columns.Add("30")
-        DT3.Columns.Add("20")
-        DT3.Columns.Add("17")
-        DT3.Columns.Add("15")
-        DT3.Columns.Add("12")
-        DT3.Columns.Add("10")
-        DT3.Columns.Add("6")
-        DT3.Columns.Add("Other")
+        BandsByYearTable.Columns.Add("Year")
+        BandsByYearTable.Columns.Add("160")
+        BandsByYearTable.Columns.Add("80")
+        BandsByYearTable.Columns.Add("40")
+        BandsByYearTable.Columns.Add("30")
+        BandsByYearTable.Columns.Add("20")
+        BandsByYearTable.Columns.Add("17")
+        BandsByYearTable.Columns.Add("15")
+        BandsByYearTable.Columns.Add("12")
+        BandsByYearTable.Columns.Add("10")
+        BandsByYearTable.Columns.Add("6")
+        BandsByYearTable.Columns.Add("Other")
 
-        DT4.Columns.Add("Year")
-        DT4.Columns.Add("AF")
-        DT4.Columns.Add("AS")
-        DT4.Columns.Add("EU")
-        DT4.Columns.Add("NA")
-        DT4.Columns.Add("OC")
-        DT4.Columns.Add("SA")
+        ContinentsByYearTable.Columns.Add("Year")
+        ContinentsByYearTable.Columns.Add("AF")
+        ContinentsByYearTable.Columns.Add("AS")
+        ContinentsByYearTable.Columns.Add("EU")
+        ContinentsByYearTable.Columns.Add("NA")
+        ContinentsByYearTable.Columns.Add("OC")
+        ContinentsByYearTable.Columns.Add("SA")
 
-        DT5.Columns.Add("year")
-        DT5.Columns.Add("CQDXFIELD")
+        CqdxfieldByYearTable.Columns.Add("year")
+        CqdxfieldByYearTable.Columns.Add("CQDXFIELD")
 
-        DT6.Columns.Add("year")
-        DT6.Columns.Add("DXCC")
+        DxccByYearTable.Columns.Add("year")
+        DxccByYearTable.Columns.Add("DXCC")
 
-        DT7.Columns.Add("year")
-        DT7.Columns.Add("WAZ")
-        DT8.Columns.Add("year")
-        DT8.Columns.Add("WAS")
+        WazByYearTable.Columns.Add("year")
+        WazByYearTable.Columns.Add("WAZ")
+        WasByYearTable.Columns.Add("year")
+        WasByYearTable.Columns.Add("WAS")
 
         With DataGridView1
             ' Month labels are two digits, matching the strMonth values cut from the date.
@@ -378,7 +378,7 @@ Partial Public Class Form1
             If posWAC Then
                 strWAC = Mid(strLine, posWAC + 8, 2)
                 ' Any continent code other than these six is blanked, matching the six columns of
-                ' DT4.
+                ' ContinentsByYearTable.
                 If strWAC <> "AF" And strWAC <> "AS" And strWAC <> "EU" And
                     strWAC <> "NA" And strWAC <> "OC" And strWAC <> "SA" Then
                     strWAC = ""

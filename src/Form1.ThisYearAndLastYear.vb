@@ -71,7 +71,7 @@ Partial Public Class Form1
 
         Dim ValuesDataSet As New DataSet()
         Dim table As New DataTable()
-        table.Columns.Add("US State", Type.GetType("System.String"))
+        table.Columns.Add("Band", Type.GetType("System.String"))
         table.Columns.Add("This Year", Type.GetType("System.Int32"))
         table.Columns.Add("Previous Year", Type.GetType("System.Int32"))
 
@@ -82,62 +82,62 @@ Partial Public Class Form1
         ' Row order sets the X-axis order, from 160m to 6m.
         Dim row As DataRow = ValuesDataSet.Tables(0).NewRow()
         row(0) = "160m"
-        row(1) = o160
-        row(2) = p160
+        row(1) = thisYear160
+        row(2) = previousYear160
         ValuesDataSet.Tables(0).Rows.Add(row)
 
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "80m"
-        row(1) = o80
-        row(2) = p80
+        row(1) = thisYear80
+        row(2) = previousYear80
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "40m"
-        row(1) = o40
-        row(2) = p40
+        row(1) = thisYear40
+        row(2) = previousYear40
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "30m"
-        row(1) = o30
-        row(2) = p30
+        row(1) = thisYear30
+        row(2) = previousYear30
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "20m"
-        row(1) = o20
-        row(2) = p20
+        row(1) = thisYear20
+        row(2) = previousYear20
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "17m"
-        row(1) = o17
-        row(2) = p17
+        row(1) = thisYear17
+        row(2) = previousYear17
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "15m"
-        row(1) = o15
-        row(2) = p15
+        row(1) = thisYear15
+        row(2) = previousYear15
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "12m"
-        row(1) = o12
-        row(2) = p12
+        row(1) = thisYear12
+        row(2) = previousYear12
         ValuesDataSet.Tables(0).Rows.Add(row)
 
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "10m"
-        row(1) = o10
-        row(2) = p10
+        row(1) = thisYear10
+        row(2) = previousYear10
         ValuesDataSet.Tables(0).Rows.Add(row)
         row = ValuesDataSet.Tables(0).NewRow()
         row(0) = "6m"
-        row(1) = o6
-        row(2) = p6
+        row(1) = thisYear6
+        row(2) = previousYear6
         ValuesDataSet.Tables(0).Rows.Add(row)
 
 

@@ -149,8 +149,8 @@ Partial Public Class Form1
     ''' relation between them holds only through the code that updates them.
     ''' </summary>
     Dim nAK As Integer, nAL As Integer, nAR As Integer, nAZ As Integer, nCA As Integer, nCO As Integer, nCT As Integer, nDE As Integer, nFL As Integer, nGA As Integer, nHI As Integer, nIA As Integer, nID As Integer, nIL As Integer, nIN As Integer, nKS As Integer, nKY As Integer, nLA As Integer, nMA As Integer, nMD As Integer, nME As Integer, nMI As Integer, nMN As Integer, nMO As Integer, nMS As Integer, nMT As Integer, nNC As Integer, nND As Integer, nNE As Integer, nNH As Integer, nNJ As Integer, nNM As Integer, nNV As Integer, nNY As Integer, nOH As Integer, nOK As Integer, nOR As Integer, nPA As Integer, nRI As Integer, nSC As Integer, nSD As Integer, nTN As Integer, nTX As Integer, nUT As Integer, nVA As Integer, nVT As Integer, nWA As Integer, nWI As Integer, nWV As Integer, nWY As Integer, nAll As Integer
-    Dim o160 As Integer, o80 As Integer, o40 As Integer, o30 As Integer, o20 As Integer, o17 As Integer, o15 As Integer, o12 As Integer, o10 As Integer, o6 As Integer
-    Dim p160 As Integer, p80 As Integer, p40 As Integer, p30 As Integer, p20 As Integer, p17 As Integer, p15 As Integer, p12 As Integer, p10 As Integer, p6 As Integer
+    Dim thisYear160 As Integer, thisYear80 As Integer, thisYear40 As Integer, thisYear30 As Integer, thisYear20 As Integer, thisYear17 As Integer, thisYear15 As Integer, thisYear12 As Integer, thisYear10 As Integer, thisYear6 As Integer
+    Dim previousYear160 As Integer, previousYear80 As Integer, previousYear40 As Integer, previousYear30 As Integer, previousYear20 As Integer, previousYear17 As Integer, previousYear15 As Integer, previousYear12 As Integer, previousYear10 As Integer, previousYear6 As Integer
     Dim strLastYear As String
     Dim index_P As Integer
 
