@@ -14,7 +14,7 @@ Partial Public Class Form1
             Dim sSeriesName As String = datasetBandsByMonth.Tables(0).Columns(I).ColumnName
             Form19.Chart1.Series.Add(sSeriesName)
             Form19.Chart1.Series(sSeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedColumn
-            Form19.Chart1.Series(sSeriesName).XValueMember = datasetBandsByMonth.Tables(0).Columns(0).ColumnName.ToString
+            Form19.Chart1.Series(sSeriesName).XValueMember = datasetBandsByMonth.Tables(0).Columns(0).ColumnName
             Form19.Chart1.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Form19.Chart1.ChartAreas(0).AxisX.Title = "QSO by Band for each Month " & Form19.ComboBox1.Text
             ' The Y member is found by the series name, so series names must stay equal to the
@@ -56,7 +56,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Function GetData_BandsByMonth()
+    Private Function GetData_BandsByMonth() As DataSet
         Dim dataset As New DataSet()
         Dim onetable As New DataTable
 

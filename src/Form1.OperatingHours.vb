@@ -11,9 +11,7 @@ Partial Public Class Form1
         ' second run would fail on "160m" without it.
         Form20.Chart1.Series.Clear()
 
-        ' The builder has no declared return type, so it returns Object and has to be cast back to
-        ' a DataSet.
-        Dim ds = DirectCast(GetData_QSObyOperatingTimeBand(), DataSet)
+        Dim ds = GetData_QSObyOperatingTimeBand()
         Form20.Chart1.DataSource = ds
 
         ' Column 0 holds the slot label and is the X value of every series, so series start at
@@ -28,7 +26,7 @@ Partial Public Class Form1
             ' the series stack along each bar.
             Form20.Chart1.Series(strName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
 
-            Form20.Chart1.Series(strName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Form20.Chart1.Series(strName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
             Form20.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form20.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
@@ -64,7 +62,7 @@ Partial Public Class Form1
     ''' must follow the order the columns are added here: Item(1) is 160m through Item(10) is 6m. A
     ''' new band needs a column, twelve counters and an Item in every row.
     ''' </summary>
-    Private Function GetData_QSObyOperatingTimeBand()
+    Private Function GetData_QSObyOperatingTimeBand() As DataSet
         Dim ds As New DataSet
         Dim dt As New DataTable
 
@@ -282,7 +280,7 @@ Partial Public Class Form1
         ' the duplicate name.
         Form20.Chart2.Series.Clear()
 
-        Dim ds = DirectCast(GetData_QSObyOperatingTimeCont(), DataSet)
+        Dim ds = GetData_QSObyOperatingTimeCont()
 
         Form20.Chart2.DataSource = ds
 
@@ -295,7 +293,7 @@ Partial Public Class Form1
 
             Form20.Chart2.Series(strName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
 
-            Form20.Chart2.Series(strName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Form20.Chart2.Series(strName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
             Form20.Chart2.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form20.Chart2.ChartAreas(0).AxisX.MinorGrid.Enabled = False
@@ -323,7 +321,7 @@ Partial Public Class Form1
     ''' Same layout as the band table with six continent columns. Item(1) is AF through Item(6) is
     ''' SA, in the order the columns are added.
     ''' </summary>
-    Private Function GetData_QSObyOperatingTimeCont()
+    Private Function GetData_QSObyOperatingTimeCont() As DataSet
         Dim ds As New DataSet
         Dim dt As New DataTable
 
@@ -510,7 +508,7 @@ Partial Public Class Form1
             ' Val turns the month text into a number and the index is one less, so "03" gives 3
             ' and selects index 2, the item "03". Text Val reads as 0 gives -1, which leaves no
             ' month selected; a month above 12 puts the index out of range and throws.
-            .SelectedIndex = CInt(Val(strThisMonth) - 1)
+            .SelectedIndex = Val(strThisMonth) - 1
         End With
 
         ' Both pickers already hold their selections when ShowMonthActivity is called.

@@ -257,7 +257,7 @@ Partial Public Class Form1
     ''' </summary>
     Friend Sub CheckQSObyOperatingTime()
         Dim rows = RowsOf(Form20.ComboBox1.Text)
-        Dim slot = Function(r As DataRow) CInt((Val(r(20)) \ 2) * 2).ToString("00")
+        Dim slot = Function(r As DataRow) ((Val(r(20)) \ 2) * 2).ToString("00")
         Dim counts = CountBy(rows, Function(r) r(5) & slot(r))
         m160_OT00 = CountOf(counts, "160m00") : m80_OT00 = CountOf(counts, "80m00") : m40_OT00 = CountOf(counts, "40m00") : m30_OT00 = CountOf(counts, "30m00") : m20_OT00 = CountOf(counts, "20m00") : m17_OT00 = CountOf(counts, "17m00") : m15_OT00 = CountOf(counts, "15m00") : m12_OT00 = CountOf(counts, "12m00") : m10_OT00 = CountOf(counts, "10m00") : m6_OT00 = CountOf(counts, "6m00")
         m160_OT02 = CountOf(counts, "160m02") : m80_OT02 = CountOf(counts, "80m02") : m40_OT02 = CountOf(counts, "40m02") : m30_OT02 = CountOf(counts, "30m02") : m20_OT02 = CountOf(counts, "20m02") : m17_OT02 = CountOf(counts, "17m02") : m15_OT02 = CountOf(counts, "15m02") : m12_OT02 = CountOf(counts, "12m02") : m10_OT02 = CountOf(counts, "10m02") : m6_OT02 = CountOf(counts, "6m02")

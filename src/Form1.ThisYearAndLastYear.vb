@@ -22,7 +22,7 @@ Partial Public Class Form1
             Form22.Chart1.Series(cname).ChartType =
                        DataVisualization.Charting.SeriesChartType.Column
             Form22.Chart1.Series(cname).XValueMember =
-                      ValuesDataSet.Tables(0).Columns(0).ColumnName.ToString()
+                      ValuesDataSet.Tables(0).Columns(0).ColumnName
             Form22.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form22.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
             Form22.Chart1.Series(cname).YValueMembers = cname
@@ -65,7 +65,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Returns one table with the band label in column 0, then one Int32 column per series.
     ''' </summary>
-    Private Function GetData_QSOsByBandThisYearAndLastYear()
+    Private Function GetData_QSOsByBandThisYearAndLastYear() As DataSet
 
 
 
