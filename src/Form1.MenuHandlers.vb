@@ -95,8 +95,7 @@ Partial Public Class Form1
     Private Sub Chart_GetToolTipText(sender As Object, e As ToolTipEventArgs) Handles Chart1.GetToolTipText, Chart5.GetToolTipText, Chart6.GetToolTipText, Chart7.GetToolTipText
         ' Only data points get text, and only while frgToolTip is set.
         If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And frgToolTip) Then
-            Dim idx As Integer = e.HitTestResult.PointIndex
-            Dim dp As DataPoint = e.HitTestResult.Series.Points(idx)
+            Dim dp As DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             e.Text = String.Format("{0}({1}) : {2}", e.HitTestResult.Series.Name, dp.AxisLabel, dp.YValues(0))
         End If
     End Sub

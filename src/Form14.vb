@@ -21,8 +21,7 @@ Public Class Form14
 
         If e.HitTestResult.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint And frgToolTip = True Then
 
-            Dim intIndex As Integer = e.HitTestResult.PointIndex
-            Dim dp As DataVisualization.Charting.DataPoint = e.HitTestResult.Series.Points(intIndex)
+            Dim dp As DataVisualization.Charting.DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             e.Text = String.Format("{0}({1}) : {2}", e.HitTestResult.Series.Name, dp.AxisLabel, dp.YValues(0))
         End If
     End Sub

@@ -17,8 +17,7 @@ Public Class Form15
 
     Private Sub Chart1_GetToolTipText(sender As Object, e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles Chart1.GetToolTipText
         If e.HitTestResult.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint And frgToolTip = True Then
-            Dim intIndex As Integer = e.HitTestResult.PointIndex
-            Dim dp As DataVisualization.Charting.DataPoint = e.HitTestResult.Series.Points(intIndex)
+            Dim dp As DataVisualization.Charting.DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             e.Text = String.Format("{0}({1}) : {2}", e.HitTestResult.Series.Name, dp.AxisLabel, dp.YValues(0))
         End If
     End Sub

@@ -21,8 +21,7 @@ Public Class Form4
         ' Only data points get text, and only while frgToolTip is set.
         If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And frgToolTip) Then
             ' Data Points
-            Dim idx As Integer = e.HitTestResult.PointIndex
-            Dim dp As DataPoint = e.HitTestResult.Series.Points(idx)
+            Dim dp As DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             ' x-axis values
             e.Text = String.Format("{0}({1}) : {2}", e.HitTestResult.Series.Name, dp.AxisLabel, dp.YValues(0))
         End If
