@@ -745,10 +745,10 @@ Partial Public Class Form1
                         End If
                 End Select
             End If
-            ' index_P is not reset here, so the caller must set it and ProgressBar1.Maximum to fit
+            ' progressIndex is not reset here, so the caller must set it and ProgressBar1.Maximum to fit
             ' the row count; setting Value above Maximum throws ArgumentOutOfRangeException.
-            index_P = index_P + 1
-            ProgressBar1.Value = index_P
+            progressIndex = progressIndex + 1
+            ProgressBar1.Value = progressIndex
         Next
 
         Dim TotalCountCurr As Integer

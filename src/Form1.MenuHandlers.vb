@@ -56,8 +56,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ShowTooltipForNotStackedChartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowTooltipForNotStackedChartToolStripMenuItem.Click
-        frgToolTip = ShowTooltipForNotStackedChartToolStripMenuItem.Checked
-        My.Settings.ShowToolTip = frgToolTip
+        showToolTip = ShowTooltipForNotStackedChartToolStripMenuItem.Checked
+        My.Settings.ShowToolTip = showToolTip
     End Sub
 
     Private Sub ShowInformationalEntriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowInformationalEntriesToolStripMenuItem.Click
@@ -93,8 +93,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Chart_GetToolTipText(sender As Object, e As ToolTipEventArgs) Handles Chart1.GetToolTipText, Chart5.GetToolTipText, Chart6.GetToolTipText, Chart7.GetToolTipText
-        ' Only data points get text, and only while frgToolTip is set.
-        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And frgToolTip) Then
+        ' Only data points get text, and only while showToolTip is set.
+        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And showToolTip) Then
             Dim dp As DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             e.Text = String.Format("{0}({1}) : {2}", e.HitTestResult.Series.Name, dp.AxisLabel, dp.YValues(0))
         End If
@@ -211,11 +211,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' FillAwardSummary moves ProgressBar1 one step per row from index_P, so both are set for DT first.
+    ''' FillAwardSummary moves ProgressBar1 one step per row from progressIndex, so both are set for DT first.
     ''' </summary>
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
         ProgressBar1.Maximum = DT.Rows.Count
-        index_P = 0
+        progressIndex = 0
         ProgressBar1.Visible = True
         FillAwardSummary()
         ProgressBar1.Visible = False

@@ -145,9 +145,9 @@ Partial Public Class Form1
         ShowTooltipForNotStackedChartToolStripMenuItem.Checked = My.Settings.ShowToolTip
 
         If ShowTooltipForNotStackedChartToolStripMenuItem.Checked = True Then
-            frgToolTip = True
+            showToolTip = True
         Else
-            frgToolTip = False
+            showToolTip = False
         End If
 
         ShowDataLabellToolStripMenuItem5.Checked = My.Settings.ShowDatalabelQSObyMode

@@ -152,7 +152,7 @@ Partial Public Class Form1
     Dim thisYear160 As Integer, thisYear80 As Integer, thisYear40 As Integer, thisYear30 As Integer, thisYear20 As Integer, thisYear17 As Integer, thisYear15 As Integer, thisYear12 As Integer, thisYear10 As Integer, thisYear6 As Integer
     Dim previousYear160 As Integer, previousYear80 As Integer, previousYear40 As Integer, previousYear30 As Integer, previousYear20 As Integer, previousYear17 As Integer, previousYear15 As Integer, previousYear12 As Integer, previousYear10 As Integer, previousYear6 As Integer
     Dim strLastYear As String
-    Dim index_P As Integer
+    Dim progressIndex As Integer
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -17,8 +17,8 @@ Public Class Form5
     End Sub
 
     Private Sub Chart1_GetToolTipText(sender As Object, e As ToolTipEventArgs) Handles Chart1.GetToolTipText
-        ' Only data points get text, and only while frgToolTip is set.
-        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And frgToolTip) Then
+        ' Only data points get text, and only while showToolTip is set.
+        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And showToolTip) Then
             ' Data Points
             Dim dp As DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             ' x-axis values

@@ -35,7 +35,7 @@ Public Class Form6
     End Sub
 
     Private Sub Chart1_GetToolTipText(sender As Object, e As ToolTipEventArgs) Handles Chart1.GetToolTipText
-        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And frgToolTip) Then
+        If (e.HitTestResult.ChartElementType = ChartElementType.DataPoint And showToolTip) Then
             ' Data Points
             Dim dp As DataPoint = e.HitTestResult.Series.Points(e.HitTestResult.PointIndex)
             ' x-axis values

@@ -6,6 +6,6 @@ Module Module1
     ''' <summary>
     ''' Set from Option > Show tooltip; the GetToolTipText handlers give text only while it is True.
     ''' </summary>
-    Public frgToolTip As Boolean
+    Public showToolTip As Boolean
 
 End Module
