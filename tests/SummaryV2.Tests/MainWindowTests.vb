@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's jobs, each through Form1 started as the program starts it on test.adi.
+''' The main window's grids, pickers and menus, each through Form1 started as the program starts it on test.adi.
 ''' </summary>
 Public Class MainWindowTests
 
@@ -150,14 +150,14 @@ Public Class MainWindowTests
                         Dim form = Program.Start()
                         Assert.Empty(Hover(form.Chart1))
                         form.ShowTooltipForNotStackedChartToolStripMenuItem.PerformClick()
-                        Assert.True(SummaryV2.frgToolTip)
+                        Assert.True(SummaryV2.showToolTip)
                         Assert.True(SummaryV2.My.MySettings.Default.ShowToolTip)
                         Assert.Contains("Series1(40m) : 2", Hover(form.Chart1))
                         Assert.Contains("Series1(03) : 3", Hover(form.Chart5))
                         Assert.Contains("Series1(NA) : 4", Hover(form.Chart6))
                         Assert.Contains("Series1(FT8) : 2", Hover(form.Chart7))
                         form.ShowTooltipForNotStackedChartToolStripMenuItem.PerformClick()
-                        Assert.False(SummaryV2.frgToolTip)
+                        Assert.False(SummaryV2.showToolTip)
                     End Sub)
     End Sub
 
