@@ -45,11 +45,6 @@ Partial Public Class Form1
 
         GrayBackcolor_Chart()
 
-        If ShowDataLabelToolStripMenuItem2.Checked = True Then
-        Else
-        End If
-
-
         ' Binding comes last so it reads the DataSource with every series already mapped to its
         ' columns.
         Form19.Chart1.DataBind()
