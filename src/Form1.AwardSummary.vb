@@ -745,8 +745,8 @@ Partial Public Class Form1
                         End If
                 End Select
             End If
-            ' progressIndex is not reset here, so the caller must set it and ProgressBar1.Maximum to fit
-            ' the row count; setting Value above Maximum throws ArgumentOutOfRangeException.
+            ' progressIndex is not reset here, so the caller must set it and ProgressBar1.Maximum to
+            ' fit the row count; setting Value above Maximum throws ArgumentOutOfRangeException.
             progressIndex = progressIndex + 1
             ProgressBar1.Value = progressIndex
         Next

@@ -211,7 +211,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' FillAwardSummary moves ProgressBar1 one step per row from progressIndex, so both are set for DT first.
+    ''' FillAwardSummary moves ProgressBar1 one step per row from progressIndex, so both are set
+    ''' for DT first.
     ''' </summary>
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
         ProgressBar1.Maximum = DT.Rows.Count
